@@ -20,7 +20,7 @@ Public Class FPingAsync
     End Sub
     Private Sub MisPrueba()
         ' Llamada con delegado
-        Dim Ip As String = "192.168.1."
+        Dim Ip As String = My.Settings.Ip
         ' hacer varios Llamadas 
         NuremoPruebos = 10
         For Contador As Integer = 0 To NuremoPruebos
