@@ -23,7 +23,7 @@ Public Class FPingAsync
         Dim Ip As String = My.Settings.Ip
         ' hacer varios Llamadas 
         NuremoPruebos = 10
-        For Contador As Integer = 0 To NuremoPruebos
+        For Contador As Integer = 0 To NuremoPruebos - 1
             ' Runs ChkPing on a worker thread; Mostrar is then called on that thread when it ends.
             Prueba.BeginInvoke(Ip & Contador.ToString.Trim, AddressOf Mostrar, Nothing)
         Next
@@ -31,16 +31,18 @@ Public Class FPingAsync
     End Sub
     Private Sub Mostrar(ByVal Resulta As IAsyncResult)
         Static ContadorResultas As Integer
-        If ContadorResultas = 0 Then
-            ' The array index is the upper bound: 0 gives one slot, and later 3 grows a 3-slot
-            ' array to 4.
-            TablasResultas = New String(ContadorResultas) {}
-        Else
-            ReDim Preserve TablasResultas(ContadorResultas)
-        End If
-        ContadorResultas = TablasResultas.Length
-        ' Obtener el valor devuelto del delegado
-        TablasResultas(ContadorResultas - 1) = Prueba.EndInvoke(Resulta)
+        SyncLock Me
+            If ContadorResultas = 0 Then
+                ' The array index is the upper bound: 0 gives one slot, and later 3 grows a 3-slot
+                ' array to 4.
+                TablasResultas = New String(ContadorResultas) {}
+            Else
+                ReDim Preserve TablasResultas(ContadorResultas)
+            End If
+            ContadorResultas = TablasResultas.Length
+            ' Obtener el valor devuelto del delegado
+            TablasResultas(ContadorResultas - 1) = Prueba.EndInvoke(Resulta)
+        End SyncLock
     End Sub
     ' Definir el delegado
     Public Delegate Function CheckPing(ByVal Ip As String) As String
