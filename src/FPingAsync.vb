@@ -2,6 +2,7 @@ Public Class FPingAsync
     Dim Prueba As CheckPing = AddressOf MiClasePing.ChkPing
     Dim TablasResultas() As String
     Dim NuremoPruebos As Integer
+    Dim ContadorResultas As Integer
     
     Private Sub BPuebas_Click(sender As System.Object, e As System.EventArgs) Handles BPuebas.Click
         MisPrueba()
@@ -23,6 +24,7 @@ Public Class FPingAsync
         Dim Ip As String = My.Settings.Ip
         ' hacer varios Llamadas 
         NuremoPruebos = 10
+        ContadorResultas = 0
         For Contador As Integer = 0 To NuremoPruebos - 1
             ' Runs ChkPing on a worker thread; Mostrar is then called on that thread when it ends.
             Prueba.BeginInvoke(Ip & Contador.ToString.Trim, AddressOf Mostrar, Nothing)
@@ -30,7 +32,6 @@ Public Class FPingAsync
         MessageBox.Show("Pruebas enviadas, resultados disponibles más tarde")
     End Sub
     Private Sub Mostrar(ByVal Resulta As IAsyncResult)
-        Static ContadorResultas As Integer
         SyncLock Me
             If ContadorResultas = 0 Then
                 ' The array index is the upper bound: 0 gives one slot, and later 3 grows a 3-slot

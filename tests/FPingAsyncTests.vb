@@ -45,6 +45,9 @@ Public Class FPingAsyncTests
             Threading.Thread.Sleep(3000)
             Assert.False(Press(Forma, "BResultas"))
             Assert.Equal(10, Lista(Forma).Count)
+            ' A new Puebas drops the first results: one of its answers is still missing.
+            Press(Forma, "BPuebas")
+            Assert.True(Press(Forma, "BResultas"))
         End Using
     End Sub
 End Class
