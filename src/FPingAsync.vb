@@ -42,7 +42,12 @@ Public Class FPingAsync
             End If
             ContadorResultas = TablasResultas.Length
             ' Obtener el valor devuelto del delegado
-            TablasResultas(ContadorResultas - 1) = Prueba.EndInvoke(Resulta)
+            Try
+                TablasResultas(ContadorResultas - 1) = Prueba.EndInvoke(Resulta)
+            Catch
+                ' The Ping threw (no network, say): the slot stays empty, so Resultas says the
+                ' results are not available.
+            End Try
         End SyncLock
     End Sub
     ' Definir el delegado
