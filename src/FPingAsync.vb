@@ -9,6 +9,7 @@ Public Class FPingAsync
     End Sub
     Private Sub BResultas_Click(sender As System.Object, e As System.EventArgs) Handles BResultas.Click
         Try
+            LBResultas.Items.Clear()
             ' Fails while results are still missing; the Catch then clears the list and shows the
             ' warning instead.
             For Contador As Integer = 0 To NuremoPruebos - 1
