@@ -1,7 +1,7 @@
 Public Class FPingAsync
     Dim Prueba As CheckPing = AddressOf MiClasePing.ChkPing
     Dim TablasResultas() As String
-    Dim NuremoPruebos As Integer
+    Dim NumeroPruebas As Integer
     Dim ContadorResultas As Integer
     
     Private Sub BPuebas_Click(sender As System.Object, e As System.EventArgs) Handles BPuebas.Click
@@ -12,7 +12,7 @@ Public Class FPingAsync
             LBResultas.Items.Clear()
             ' Fails while results are still missing; the Catch then clears the list and shows the
             ' warning instead.
-            For Contador As Integer = 0 To NuremoPruebos - 1
+            For Contador As Integer = 0 To NumeroPruebas - 1
                 LBResultas.Items.Add(TablasResultas(Contador))
             Next
         Catch
@@ -24,9 +24,9 @@ Public Class FPingAsync
         ' Llamada con delegado
         Dim Ip As String = My.Settings.Ip
         ' hacer varios Llamadas 
-        NuremoPruebos = 10
+        NumeroPruebas = 10
         ContadorResultas = 0
-        For Contador As Integer = 0 To NuremoPruebos - 1
+        For Contador As Integer = 0 To NumeroPruebas - 1
             ' Runs ChkPing on a worker thread; Mostrar is then called on that thread when it ends.
             Prueba.BeginInvoke(Ip & Contador.ToString.Trim, AddressOf Mostrar, Nothing)
         Next
