@@ -28,7 +28,7 @@ Public Class FPingAsync
         ContadorResultas = 0
         For Contador As Integer = 0 To NumeroPruebas - 1
             ' Runs ChkPing on a worker thread; Mostrar is then called on that thread when it ends.
-            Prueba.BeginInvoke(Ip & Contador.ToString.Trim, AddressOf Mostrar, Nothing)
+            Prueba.BeginInvoke(Ip & Contador, AddressOf Mostrar, Nothing)
         Next
         MessageBox.Show("Pruebas enviadas, resultados disponibles más tarde")
     End Sub
